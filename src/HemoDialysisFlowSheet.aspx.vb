@@ -196,9 +196,9 @@ Public Class Dialysis_HemoDialysisFlowSheet
             _hdFlowSheet.VP = Val(CType(item.FindControl("txtVp"), HtmlInputText).Value)
             _hdFlowSheet.AP = Val(CType(item.FindControl("txtAP"), HtmlInputText).Value)
             _hdFlowSheet.TmpDp = Val(CType(item.FindControl("txtTemp"), HtmlInputText).Value)
-            _hdFlowSheet.Complication = CType(item.FindControl("txtComplication"), HtmlTextArea).Value.Trim().Replace("'", "''")
-            _hdFlowSheet.Medication = CType(item.FindControl("txtMedication"), HtmlTextArea).Value.Trim().Replace("'", "''")
-            _hdFlowSheet.MediRoute = CType(item.FindControl("txtOralIV"), HtmlTextArea).Value.Trim().Replace("'", "''")
+            _hdFlowSheet.Complication = CType(item.FindControl("txtComplication"), HtmlTextArea).Value.Trim()
+            _hdFlowSheet.Medication = CType(item.FindControl("txtMedication"), HtmlTextArea).Value.Trim()
+            _hdFlowSheet.MediRoute = CType(item.FindControl("txtOralIV"), HtmlTextArea).Value.Trim()
             _hdFlowSheet.FlowSlNo = hidSlno.Value
             _hdFlowSheet.Remarks = CType(item.FindControl("txtremarks"), HtmlTextArea).Value
             _hdFlowSheet.UFRate = Val(CType(item.FindControl("txtufrate"), HtmlInputText).Value)
