@@ -9,6 +9,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class dialysis_hemodialysisflowsheet_aspx
         Inherits Global.Dialysis_HemoDialysisFlowSheet
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 
@@ -295,7 +296,7 @@ Namespace ASP
             upd1 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control12))
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "line-height: 4px;")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "line-height: 4px;")
             ctrl.ID = "upd1"
             Return ctrl
         End Function
@@ -1093,7 +1094,7 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control13))
             ctrl.ID = "UpdateRepeater"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%;")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "width: 100%; height: 100%;")
             Me.__BuildControl__control64(ctrl.Triggers)
             Return ctrl
         End Function
@@ -1129,7 +1130,7 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control67))
             ctrl.ID = "updatepanel9"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "float: right; display: none;")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "float: right; display: none;")
             Return ctrl
         End Function
 
