@@ -8,7 +8,8 @@ root=$(pwd)
 port=${PORT:-8080}
 rundir=${RUNDIR:-$root/.run}
 mkdir -p "$rundir"
-if [ ! -f src/bin/App.dll ] || [ ! -f src/bin/Login.dll ] || [ -n "$(find src stubs -newer src/bin/App.dll \( -name '*.vb' -o -name '*.vbproj' -o -name '*.aspx.txt' \) -not -path '*/obj/*' | head -1)" ]; then
+[ -d node_modules ] || npm ci
+if [ ! -f src/bin/App.dll ] || [ ! -f src/bin/Login.dll ] || [ ! -f src/Scripts/jquery.min.js ] || [ -n "$(find src stubs -newer src/bin/App.dll \( -name '*.vb' -o -name '*.vbproj' -o -name '*.aspx.txt' \) -not -path '*/obj/*' | head -1)" ]; then
     dotnet build src/App.vbproj
     dotnet build stubs/Login/Login.vbproj
 fi

@@ -99,4 +99,13 @@ Public Class HostTests
         head.SetField("txtPulse", "80")
         Assert.Contains("01 Dec 2026 10:00 AM", head.PostBack("RepFlowSheet$ctl00$imgSave", True))
     End Sub
+
+    <Fact>
+    Public Sub ListsTheStaffWhoseNameHoldsTheTextToSignedInUsersOnly()
+        Dim visitor As New Browser
+        visitor.Open("/Dialysis/DialysisStaff.ashx?term=an")
+        Assert.Contains("/Login.aspx?ReturnUrl=", visitor.Url)
+        Dim nurse As Browser = Browser.SignedIn("nurse", Page & "101")
+        Assert.Equal("[{""label"":""Anna Mathew"",""code"":""ST01""},{""label"":""Susan George"",""code"":""ST03""}]", nurse.Open("/Dialysis/DialysisStaff.ashx?term=an"))
+    End Sub
 End Class
