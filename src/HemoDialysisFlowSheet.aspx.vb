@@ -112,6 +112,7 @@ Public Class Dialysis_HemoDialysisFlowSheet
             End If
 
         Catch ex As Exception
+            _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
             FillRepeater = False
         End Try
     End Function
@@ -221,6 +222,7 @@ Public Class Dialysis_HemoDialysisFlowSheet
             End If
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.RunScript(Me, "ShowError('Error','Failed To Save Flow Sheet Entry ');", False)
             Return False
         Finally
             ExecuetScripts()
@@ -232,6 +234,7 @@ Public Class Dialysis_HemoDialysisFlowSheet
         Try
             Dim item As Control = RepFlowSheet.Controls(0).Controls(0)
             Dim RetData As New DataTable
+            hidSlno.Value = 0
             RetData = _DialysisBLL.GetHemoDialysisFlowSheetSingleRow(Slno)
             If RetData.Rows.Count > 0 Then
                 Dim TakeTime As DateTime = RetData.Rows(0)("TakeTime")
@@ -249,9 +252,12 @@ Public Class Dialysis_HemoDialysisFlowSheet
                 CType(item.FindControl("txtremarks"), HtmlTextArea).Value = IIf(IsDBNull(RetData.Rows(0)("DSC_REMARKS")), "", RetData.Rows(0)("DSC_REMARKS").ToString().Trim())
                 CType(item.FindControl("txtufrate"), HtmlInputText).Value = IIf(IsDBNull(RetData.Rows(0)("DSN_UFRATE")), "", RetData.Rows(0)("DSN_UFRATE"))
                 hidSlno.Value = IIf(RetData.Rows(0)("SlNo") = 0, "", RetData.Rows(0)("SlNo"))
+            Else
+                hidMode.Value = "N"
             End If
             item = Nothing
         Catch ex As Exception
+            hidMode.Value = "N"
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
 
         Finally

@@ -10,10 +10,10 @@ Public Class Host
 
     Public Const Port As Integer = 18080
     Private ReadOnly _run As Process
-    Private ReadOnly _database As String = Path.Combine(TestDatabase.RepoRoot, "src", "App_Data", "dialysis.db")
+    Public Shared ReadOnly Database As String = Path.Combine(TestDatabase.RepoRoot, "src", "App_Data", "dialysis.db")
 
     Public Sub New()
-        If File.Exists(_database) Then File.Move(_database, _database & ".bak")
+        If File.Exists(Database) Then File.Move(Database, Database & ".bak")
         Dim info As New ProcessStartInfo("bash", "run.sh") With {.WorkingDirectory = TestDatabase.RepoRoot, .UseShellExecute = False}
         info.EnvironmentVariables("PORT") = Port
         info.EnvironmentVariables("RUNDIR") = Path.Combine(Path.GetTempPath(), "hdfs-host-" & Port)
@@ -37,8 +37,8 @@ Public Class Host
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.Start("kill", "-TERM " & _run.Id).WaitForExit()
         _run.WaitForExit(20000)
-        File.Delete(_database)
-        If File.Exists(_database & ".bak") Then File.Move(_database & ".bak", _database)
+        File.Delete(Database)
+        If File.Exists(Database & ".bak") Then File.Move(Database & ".bak", Database)
     End Sub
 End Class
 

@@ -72,6 +72,7 @@ Public Class HostTests
 
     <Fact>
     Public Sub EditsAReadingAndUpdatesItInPlace()
+        TestDatabase.Run(Host.Database, "INSERT INTO HD_FLOWSHEET (DVN_SLNO, TAKETIME, SBP, DBP, PULSE, BLODFLOW, VP, AP, TEMPDP, DSN_UFRATE) VALUES (104, '2026-12-15 09:00:00', 0, 0, 80, 0, 0, 0, 0, 0);")
         Dim browser As Browser = Browser.SignedIn("nurse", Page & "104")
         browser.PostBack("RepFlowSheet$ctl01$imgEdit", True)
         Assert.Equal({"15/12/2026 08:00 AM", "76", "E"}, {browser.Fields("RepFlowSheet$ctl00$txtDate"), browser.Fields("RepFlowSheet$ctl00$txtPulse"), browser.Fields("hidMode")})
@@ -80,6 +81,12 @@ Public Class HostTests
         Assert.Contains("Data Updated Successfully", delta)
         Assert.Matches("15 Dec 2026 08:00 AM(?:(?!</tr>).)*>\s*88\s*<", delta.Replace(vbCr, "").Replace(vbLf, ""))
         Assert.Equal(1, Text.RegularExpressions.Regex.Matches(delta, "15 Dec 2026 08:00 AM").Count)
+        TestDatabase.Run(Host.Database, "DELETE FROM HD_FLOWSHEET WHERE TAKETIME = '2026-12-15 09:00:00';")
+        browser.PostBack("RepFlowSheet$ctl02$imgEdit", True)
+        browser.SetField("txtDate", "15/12/2026 09:00 AM")
+        browser.SetField("txtPulse", "90")
+        browser.PostBack("RepFlowSheet$ctl00$imgSave", True)
+        Assert.Matches("15 Dec 2026 08:00 AM(?:(?!</tr>).)*>\s*88\s*<", browser.Open(Page & "104").Replace(vbCr, "").Replace(vbLf, ""))
     End Sub
 
     <Fact>

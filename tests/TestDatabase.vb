@@ -20,9 +20,14 @@ Public Class TestDatabase
         End Get
     End Property
 
-    ''' <summary>Runs SQL on the database with the sqlite3 command.</summary>
+    ''' <summary>Runs SQL on this database with the sqlite3 command.</summary>
     Public Sub Run(ByVal sql As String)
-        Dim info As New ProcessStartInfo("sqlite3", Path.Combine(Folder, "dialysis.db")) With {.RedirectStandardInput = True, .UseShellExecute = False}
+        Run(Path.Combine(Folder, "dialysis.db"), sql)
+    End Sub
+
+    ''' <summary>Runs SQL on that database file with the sqlite3 command.</summary>
+    Public Shared Sub Run(ByVal database As String, ByVal sql As String)
+        Dim info As New ProcessStartInfo("sqlite3", database) With {.RedirectStandardInput = True, .UseShellExecute = False}
         Using p As Process = Process.Start(info)
             p.StandardInput.Write(sql)
             p.StandardInput.Close()
