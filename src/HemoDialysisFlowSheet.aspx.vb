@@ -169,10 +169,10 @@ Public Class Dialysis_HemoDialysisFlowSheet
             If DateisOK = False Then
                 Throw New Exception("Error in Date ")
             End If
-            Dim Isnumberentered As Boolean = ValidateFN(CType(item.FindControl("txtSbp"), HtmlInputText).Value, CType(item.FindControl("txtDbp"), HtmlInputText).Value, CType(item.FindControl("txtPulse"), HtmlInputText).Value,
+            Dim noReading As Boolean = NoReadingEntered(CType(item.FindControl("txtSbp"), HtmlInputText).Value, CType(item.FindControl("txtDbp"), HtmlInputText).Value, CType(item.FindControl("txtPulse"), HtmlInputText).Value,
                        CType(item.FindControl("txtBF"), HtmlInputText).Value, CType(item.FindControl("txtVp"), HtmlInputText).Value, CType(item.FindControl("txtAP"), HtmlInputText).Value, CType(item.FindControl("txtTemp"), HtmlInputText).Value)
 
-            If Isnumberentered = True Then
+            If noReading = True Then
                 _genFun.RunScript(Me, "ShowError('Warning','Must enter at least  one reading ');", False)
                 ExecuetScripts()
                 Return False
@@ -266,9 +266,9 @@ Public Class Dialysis_HemoDialysisFlowSheet
 
     End Sub
 
-    Private Function ValidateFN(ByVal p1 As String, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String,
-                                ByVal p5 As String, ByVal p6 As String, ByVal p7 As String) As Boolean
-        If p1 = "" And p2 = "" And p3 = "" And p4 = "" And p5 = "" And p6 = "" And p7 = "" Then
+    Private Function NoReadingEntered(ByVal sbp As String, ByVal dbp As String, ByVal pulse As String, ByVal bloodFlow As String,
+                                      ByVal vp As String, ByVal ap As String, ByVal temp As String) As Boolean
+        If sbp = "" And dbp = "" And pulse = "" And bloodFlow = "" And vp = "" And ap = "" And temp = "" Then
             Return True
         Else
             Return False
