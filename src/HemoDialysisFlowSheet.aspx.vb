@@ -35,14 +35,11 @@ Public Class Dialysis_HemoDialysisFlowSheet
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Dim _pageGenFun As New GenFunction
-        _pageGenFun.CheckSession()
+        _genFun.CheckSession()
 
         If Not Me.Page.IsPostBack Then
             hidVisitSlno.Value = Request("VisitNo")
-            Dim blnResult As Boolean
-            Dim strVisitNo As String = hidVisitSlno.Value
-            blnResult = FillRepeater(strVisitNo)
+            FillRepeater(hidVisitSlno.Value)
             hidMode.Value = "N"
             hidSlno.Value = 0
         End If
@@ -51,8 +48,6 @@ Public Class Dialysis_HemoDialysisFlowSheet
         Dim _userRightsBll As New MenuBLL
         Dim strEditAccess As String = "N"
         Dim strstatus As String = ""
-        Dim dtvisits As New DataTable
-        Dim _DialysisBLL As New DialysisBLL
         Dim DtVisitList As DataTable = _DialysisBLL.GetDialysisVisits(hidVisitSlno.Value, "")
         If DtVisitList IsNot Nothing AndAlso DtVisitList.Rows.Count > 0 Then
             strstatus = IIf(IsDBNull(DtVisitList.Rows(0).Item("Dvc_Status")), "", DtVisitList.Rows(0).Item("Dvc_Status"))
@@ -70,11 +65,11 @@ Public Class Dialysis_HemoDialysisFlowSheet
 
         If strstatus = "C" AndAlso strEditAccess = "N" Then
             _visitLocked = True
-            _pageGenFun.RunScript(Me, "$(document).ready(function() {    $('input, select,  textarea').attr('disabled','disabled'); });", False)
+            _genFun.RunScript(Me, "$(document).ready(function() {    $('input, select,  textarea').attr('disabled','disabled'); });", False)
         End If
 
         ExecuetScripts()
-        _pageGenFun.RunScript(Me, "datepickerSet();", True)
+        _genFun.RunScript(Me, "datepickerSet();", True)
     End Sub
     Protected Sub RepFlowSheet_ItemCommand(ByVal source As Object, ByVal e As RepeaterCommandEventArgs) Handles RepFlowSheet.ItemCommand
         Try
@@ -95,15 +90,13 @@ Public Class Dialysis_HemoDialysisFlowSheet
         End Try
     End Sub
     Private Function FillRepeater(ByVal VisitSlno As String) As Boolean
-        Dim _dt As New DataTable
         Try
             Dim DtFlowSheetData As New DataTable
             Dim DtVitalRangeData As New DataTable
             DtFlowSheetData = _DialysisBLL.GetHemoDialysisFlowSheetDT(VisitSlno)
             RepFlowSheet.DataSource = DtFlowSheetData
             RepFlowSheet.DataBind()
-            Dim _dialBll As New DialysisBLL
-            DtVitalRangeData = _dialBll.GetVitalsRange()
+            DtVitalRangeData = _DialysisBLL.GetVitalsRange()
             RangeSetting(DtVitalRangeData)
             If DtFlowSheetData.Rows.Count > 0 Then
                 FillRepeater = True
@@ -144,11 +137,9 @@ Public Class Dialysis_HemoDialysisFlowSheet
             CType(item.FindControl("txtDbp"), HtmlInputText).Attributes.Add("data-min", Val(_dt.Rows(0).Item("DBP_NORM_MIN")))
             CType(item.FindControl("txtDbp"), HtmlInputText).Attributes.Add("data-max", Val(_dt.Rows(0).Item("DBP_NORM_MAX")))
             CType(item.FindControl("txtDbp"), HtmlInputText).Attributes.Add("data-unit", "mm Hg")
-            item = Nothing
             Return True
         Catch ex As Exception
-            Dim _logGenFun As New GenFunction
-            _logGenFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
         End Try
     End Function
@@ -188,7 +179,7 @@ Public Class Dialysis_HemoDialysisFlowSheet
                 Next
             End If
 
-            _hdFlowSheet.DvSlno = hidVisitSlno.Value.ToString().Trim()
+            _hdFlowSheet.DvSlno = hidVisitSlno.Value.Trim()
             _hdFlowSheet.TakeTime = Takedate
             _hdFlowSheet.SBP = Val(CType(item.FindControl("txtSbp"), HtmlInputText).Value)
             _hdFlowSheet.DBP = Val(CType(item.FindControl("txtDbp"), HtmlInputText).Value)
@@ -204,7 +195,6 @@ Public Class Dialysis_HemoDialysisFlowSheet
             _hdFlowSheet.Remarks = CType(item.FindControl("txtremarks"), HtmlTextArea).Value
             _hdFlowSheet.UFRate = Val(CType(item.FindControl("txtufrate"), HtmlInputText).Value)
 
-            item = Nothing
             SaveHDFlowShet = _DialysisBLL.SaveHemoDialysisFlowSheet(_hdFlowSheet, CType(hidMode.Value, Char))
             If SaveHDFlowShet = True Then
                 _genFun.RunScript(Me, "ClearFields();", False)
@@ -230,7 +220,6 @@ Public Class Dialysis_HemoDialysisFlowSheet
     End Function
 
     Private Sub EditFlowSheet(ByVal Slno As Integer)
-        Dim _ok As Boolean = False
         Try
             Dim item As Control = RepFlowSheet.Controls(0).Controls(0)
             Dim RetData As New DataTable
@@ -255,7 +244,6 @@ Public Class Dialysis_HemoDialysisFlowSheet
             Else
                 hidMode.Value = "N"
             End If
-            item = Nothing
         Catch ex As Exception
             hidMode.Value = "N"
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
@@ -281,10 +269,9 @@ Public Class Dialysis_HemoDialysisFlowSheet
             Exit Sub
         End If
 
-        Dim _dialBll As New DialysisBLL
         Dim _returnDT As New DataTable
         Dim _ActualDialysisStartTime As DateTime
-        _returnDT = _dialBll.GetDialysisPlan(hidVisitSlno.Value.Trim())
+        _returnDT = _DialysisBLL.GetDialysisPlan(hidVisitSlno.Value.Trim())
         If _returnDT.Rows.Count > 0 Then
             Dim DateisOK As Boolean = _genFun.ConvertToDate(txtDialStartTime.Value.Trim(), _ActualDialysisStartTime, "dd/MM/yyyy hh:mm tt")
             If DateisOK = False Then
@@ -302,7 +289,7 @@ Public Class Dialysis_HemoDialysisFlowSheet
             Dim _HDvisitNo As String = hidVisitSlno.Value.Trim()
             Dim _startstaffCode As String = hiddialStart.Value.Trim()
             Dim _retVal As Boolean
-            _retVal = _dialBll.UpdateDialStartTime(_HDvisitNo, _ActualDialysisStartTime, _startstaffCode)
+            _retVal = _DialysisBLL.UpdateDialStartTime(_HDvisitNo, _ActualDialysisStartTime, _startstaffCode)
             If _retVal = True Then
                 ExecuetScripts()
             End If
@@ -313,15 +300,14 @@ Public Class Dialysis_HemoDialysisFlowSheet
     End Sub
 
     Private Sub ExecuetScripts()
-        Dim _dialBll As New DialysisBLL
         lblstTime.Style.Remove("display")
         lblstby.Style.Remove("display")
-        lblstTime.InnerText = _dialBll.getDialStartTime(hidVisitSlno.Value.Trim()).Rows(0).Item("StartTime").ToString()
-        Dim dtData As DataTable = New DialysisBLL().GetDialysisStaff("", "")
+        lblstTime.InnerText = _DialysisBLL.getDialStartTime(hidVisitSlno.Value.Trim()).Rows(0).Item("StartTime").ToString()
+        Dim dtData As DataTable = _DialysisBLL.GetDialysisStaff("", "")
         If lblstTime.InnerText.Trim.Length > 0 Then
             Dim _startStaffCode As String = ""
             Dim _startstaffName As String = ""
-            _startStaffCode = _dialBll.getDialStartTime(hidVisitSlno.Value.Trim()).Rows(0).Item("DVC_STARTSTAFFCODE").ToString()
+            _startStaffCode = _DialysisBLL.getDialStartTime(hidVisitSlno.Value.Trim()).Rows(0).Item("DVC_STARTSTAFFCODE").ToString()
             If Not IsNothing(_startStaffCode) AndAlso _startStaffCode.Trim.Length > 0 AndAlso Not IsNothing(dtData) Then
                 Dim foundRows As DataRow() = dtData.Select("[ST_CODE]='" + _startStaffCode.Replace("'", "''") + "'")
                 If Not IsNothing(foundRows) AndAlso foundRows.Count > 0 Then
